@@ -6,6 +6,7 @@ Public Class Form3
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ShouldNotClose = False
         Try
             Form1.TextBox1.SelectionStart = Form1.TextBox1.GetFirstCharIndexFromLine(NumericUpDown1.Value - 1)
         Catch ex As Exception
