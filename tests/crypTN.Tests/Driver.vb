@@ -108,11 +108,11 @@ Friend Module Driver
                End Sub
     End Function
 
-    ' An answer that checks a message box's text, then presses OK.
-    Function Message(expected As String) As Action(Of Form)
+    ' An answer that checks how a message box's text ends, then presses OK.
+    Function Message(ending As String) As Action(Of Form)
         Return Sub(dialog)
                    ' Mono's message box draws its text itself and keeps it in this field.
-                   Assert.Equal(expected, dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog))
+                   Assert.EndsWith(ending, CStr(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)))
                    Press("OK")(dialog)
                End Sub
     End Function

@@ -53,11 +53,7 @@ Public Class EditTests
                      Answering(AddressOf main.GotoToolStripMenuItem1.PerformClick, line(2))
                      Assert.Equal(5, main.TextBox1.SelectionStart)
                      main.TextBox1.Select(0, 0)
-                     Dim hint As Action(Of Form) = Sub(dialog)
-                                                       Assert.EndsWith(Column(main, 36), CStr(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)))
-                                                       Press("OK")(dialog)
-                                                   End Sub
-                     Answering(AddressOf main.GotoToolStripMenuItem.PerformClick, line(10), hint, line(3))
+                     Answering(AddressOf main.GotoToolStripMenuItem.PerformClick, line(10), Message(Column(main, 36)), line(3))
                      Assert.Equal(10, main.TextBox1.SelectionStart)
                  End Sub)
     End Sub
