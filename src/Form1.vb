@@ -50,9 +50,10 @@ Public Class Form1
         Dim index As Integer = -1
         Dim subindex As Integer = 0
         Dim currentline As String
+        Dim allLines As IO.StreamReader = Nothing
         Try
             'All lines of "languages.cryp" are read in
-            Dim allLines As New IO.StreamReader("languages.cryp")
+            allLines = New IO.StreamReader("languages.cryp")
 
             Dim decrypted As String = crypTNDeCrypt(allLines.ReadToEnd, "")
             Dim decryptedreader As New IO.StringReader(decrypted)
@@ -90,8 +91,10 @@ Public Class Form1
 
 
         Catch
-            'File was not found or could not be read. Show Error message
+            'File was not found or could not be read. Show Error message, then close the window once it has loaded and so end the program
+            If allLines IsNot Nothing Then allLines.Close()
             MessageBox.Show("Fatal error: Could not load the languages file.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
 
     End Function
@@ -117,8 +120,8 @@ Public Class Form1
         TextBox1.Cut()
     End Function
     Private Function crypTNCopyToClipboard(ByVal crypTNTextToCopy As String) As String
-        'Copies text (Selected Text in TextBox1) to Clipboard
-        Clipboard.SetText(crypTNTextToCopy)
+        'Copies text (Selected Text in TextBox1) to Clipboard; with nothing selected the Clipboard stays as it is
+        If crypTNTextToCopy <> "" Then Clipboard.SetText(crypTNTextToCopy)
         Return crypTNTextToCopy
     End Function
     Private Function crypTNPasteFromClipboard() As String
@@ -134,9 +137,8 @@ Public Class Form1
             TextBox1.Text = ""
             Me.Text = "crypTN - ""Unnamed.txt"""
 
-        ElseIf ResultCheckForSave = MsgBoxResult.Yes Then
-            'File will be saved
-            crypTNSaveNonEncrypted()
+        ElseIf ResultCheckForSave = MsgBoxResult.Yes AndAlso crypTNSaveNonEncrypted() Then
+            'File was saved; a cancelled save cancels this as well
             'All text is deleted
             TextBox1.Text = ""
             Me.Text = "crypTN - ""Unnamed.txt"""
@@ -160,9 +162,8 @@ Public Class Form1
                 TextBox1.Text = My.Computer.FileSystem.ReadAllText(OpenFileDialog1.FileName)
                 Me.Text = "crypTN - """ & OpenFileDialog1.FileName & """"
             End If
-        ElseIf ResultCheckForSave = MsgBoxResult.Yes Then
-            'File will be saved
-            crypTNSaveNonEncrypted()
+        ElseIf ResultCheckForSave = MsgBoxResult.Yes AndAlso crypTNSaveNonEncrypted() Then
+            'File was saved; a cancelled save cancels this as well
             'Standard Filefilter for the OpenFileDialog
             OpenFileDialog1.Filter = StoreChars.Items(SelectedLanguage).SubItems(31).Text & "|*.txt|" & StoreChars.Items(SelectedLanguage).SubItems(32).Text & "|*.*"
             'The TextBox1 will be filled with the selected textfile-Content.  
@@ -205,9 +206,8 @@ Public Class Form1
 
                 End If
             End If
-        ElseIf ResultCheckForSave = MsgBoxResult.Yes Then
-            'File will be saved
-            crypTNSaveNonEncrypted()
+        ElseIf ResultCheckForSave = MsgBoxResult.Yes AndAlso crypTNSaveNonEncrypted() Then
+            'File was saved; a cancelled save cancels this as well
 
 
             If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -229,7 +229,7 @@ Public Class Form1
 
         End If
     End Function
-    Private Function crypTNSaveNonEncrypted()
+    Private Function crypTNSaveNonEncrypted() As Boolean
         'File will be saved
         SaveFileDialog1.Filter = StoreChars.Items(SelectedLanguage).SubItems(31).Text & "|*.txt|" & StoreChars.Items(SelectedLanguage).SubItems(32).Text & "|*.*"
         'SaveFile-Content will be the Text from TextBox1
@@ -243,6 +243,7 @@ Public Class Form1
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text, False)
             Me.Text = "crypTN - """ & SaveFileDialog1.FileName & """"
+            Return True
 
         End If
     End Function

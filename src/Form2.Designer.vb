@@ -73,6 +73,7 @@ Partial Class Form2
         '
         'ComboBox1
         '
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox1.FormattingEnabled = True
         Me.ComboBox1.Location = New System.Drawing.Point(12, 121)
         Me.ComboBox1.Name = "ComboBox1"

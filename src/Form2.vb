@@ -53,6 +53,7 @@ Public Class Form2
         Dim LGB As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.FromArgb(50, 50, 50), Color.FromArgb(37, 37, 37))
 
         G.FillRectangle(LGB, Me.ClientRectangle)
+        LGB.Dispose()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -63,11 +64,12 @@ Public Class Form2
 
             Browse.Navigate("http://www.updates.example/Updates.html")
 
-            While Browse.ReadyState = WebBrowserReadyState.Uninitialized
+            While Browse.ReadyState <> WebBrowserReadyState.Complete
                 Application.DoEvents()
             End While
 
             HTML = Browse.DocumentText
+            Browse.Dispose()
             ' 27 is the length of the marker: 17 for "Current Version: " plus 10 for "<big><big>".
             ' If the marker is missing, InStr gives 0 and Start becomes 27.
             Dim Start As Integer = InStr(HTML, "Current Version: <big><big>") + 27

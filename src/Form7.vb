@@ -26,6 +26,7 @@ Public Class Form7
         Dim LGB As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.FromArgb(50, 50, 50), Color.FromArgb(37, 37, 37))
 
         G.FillRectangle(LGB, Me.ClientRectangle)
+        LGB.Dispose()
     End Sub
 
     Private Sub Form7_Load(sender As Object, e As EventArgs) Handles MyBase.Load

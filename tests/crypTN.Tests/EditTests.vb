@@ -17,6 +17,9 @@ Public Class EditTests
                      Assert.Equal("world", main.TextBox1.SelectedText)
                      main.CopyToolStripMenuItem1.PerformClick()
                      Assert.Equal("world", Clipboard.GetText())
+                     main.TextBox1.Select(0, 0)
+                     main.KopierenToolStripButton.PerformClick()
+                     Assert.Equal("world", Clipboard.GetText())
                  End Sub)
     End Sub
 

@@ -11,6 +11,7 @@ Public Class FileTests
                      Assert.DoesNotContain("diary", File.ReadAllText(saved))
 
                      main.TextBox1.Text = "other"
+                     Answering(AddressOf main.ToolStripButton1.PerformClick, Press("Yes"), Press("Cancel"))
                      main.OpenFileDialog2.FileName = saved
                      Answering(AddressOf main.OpenEncryptedToolStripMenuItem.PerformClick, Press("No"), Press("Open"), Password("wrong"), Message(Column(main, 45)))
                      Assert.Equal("other", main.TextBox1.Text)
@@ -53,6 +54,8 @@ Public Class FileTests
                      Assert.Equal("plain text", File.ReadAllText(saved))
 
                      main.TextBox1.Text = "other"
+                     ' A save that is cancelled cancels the opening too.
+                     Answering(AddressOf main.ÖffnenToolStripButton.PerformClick, Press("Yes"), Press("Cancel"))
                      main.OpenFileDialog1.FileName = saved
                      Answering(AddressOf main.OpenNonencryptedToolStripMenuItem.PerformClick, Press("No"), Press("Open"))
                      Assert.Equal("plain text", main.TextBox1.Text)
@@ -65,6 +68,7 @@ Public Class FileTests
                      Dim main = Start()
                      main.TextBox1.Text = "draft"
                      Answering(AddressOf main.NewToolStripMenuItem.PerformClick, Press("Cancel"))
+                     Answering(AddressOf main.NewToolStripMenuItem.PerformClick, Press("Yes"), Press("Cancel"))
                      Assert.Equal("draft", main.TextBox1.Text)
                      main.SaveFileDialog1.FileName = Path.Combine(folder, "draft.txt")
                      Answering(AddressOf main.NewToolStripMenuItem.PerformClick, Press("Yes"), Press("Save"))

@@ -6,6 +6,10 @@ Public Class StartTests
                      Dim listed As String() = Nothing
                      Dim main = Launch(Sub(setup)
                                            listed = DirectCast(setup, crypTN.Form2).ComboBox1.Items.Cast(Of String)().ToArray()
+                                           ' Types "x" into the language box as the keyboard does (Mono takes the keys in its edit field, where the box has one).
+                                           Dim box As Control = DirectCast(setup, crypTN.Form2).ComboBox1
+                                           box = If(GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box), box)
+                                           GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {Windows.Forms.Message.Create(box.Handle, &H102, New IntPtr(AscW("x"c)), IntPtr.Zero)})
                                            Press("Start")(setup)
                                        End Sub)
                      Assert.Equal({"English", "German"}, listed)
