@@ -43,8 +43,8 @@ Partial Class Form1
         Me.OpenNonencryptedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenEncryptedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.SaveAsEncryptedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveAsNonencryptedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SaveAsEncryptedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -191,7 +191,7 @@ Partial Class Form1
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.ToolStripSeparator1, Me.OpenNonencryptedToolStripMenuItem, Me.OpenEncryptedToolStripMenuItem, Me.ToolStripSeparator2, Me.SaveAsEncryptedToolStripMenuItem, Me.SaveAsNonencryptedToolStripMenuItem, Me.ToolStripSeparator3, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewToolStripMenuItem, Me.ToolStripSeparator1, Me.OpenNonencryptedToolStripMenuItem, Me.OpenEncryptedToolStripMenuItem, Me.ToolStripSeparator2, Me.SaveAsNonencryptedToolStripMenuItem, Me.SaveAsEncryptedToolStripMenuItem, Me.ToolStripSeparator3, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FileToolStripMenuItem.ForeColor = System.Drawing.Color.Black
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
@@ -239,26 +239,26 @@ Partial Class Form1
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(272, 6)
         '
-        'SaveAsEncryptedToolStripMenuItem
-        '
-        Me.SaveAsEncryptedToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SaveAsEncryptedToolStripMenuItem.Image = Global.crypTN.My.Resources.Resources.save
-        Me.SaveAsEncryptedToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.SaveAsEncryptedToolStripMenuItem.Name = "SaveAsEncryptedToolStripMenuItem"
-        Me.SaveAsEncryptedToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) _
-            Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.SaveAsEncryptedToolStripMenuItem.Size = New System.Drawing.Size(275, 38)
-        Me.SaveAsEncryptedToolStripMenuItem.Text = "Save as non-encrypted"
-        '
         'SaveAsNonencryptedToolStripMenuItem
         '
         Me.SaveAsNonencryptedToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SaveAsNonencryptedToolStripMenuItem.Image = Global.crypTN.My.Resources.Resources.document_save_as
+        Me.SaveAsNonencryptedToolStripMenuItem.Image = Global.crypTN.My.Resources.Resources.save
         Me.SaveAsNonencryptedToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.SaveAsNonencryptedToolStripMenuItem.Name = "SaveAsNonencryptedToolStripMenuItem"
-        Me.SaveAsNonencryptedToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.SaveAsNonencryptedToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) _
+            Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.SaveAsNonencryptedToolStripMenuItem.Size = New System.Drawing.Size(275, 38)
-        Me.SaveAsNonencryptedToolStripMenuItem.Text = "Save as encrypted"
+        Me.SaveAsNonencryptedToolStripMenuItem.Text = "Save as non-encrypted"
+        '
+        'SaveAsEncryptedToolStripMenuItem
+        '
+        Me.SaveAsEncryptedToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SaveAsEncryptedToolStripMenuItem.Image = Global.crypTN.My.Resources.Resources.document_save_as
+        Me.SaveAsEncryptedToolStripMenuItem.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.SaveAsEncryptedToolStripMenuItem.Name = "SaveAsEncryptedToolStripMenuItem"
+        Me.SaveAsEncryptedToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.SaveAsEncryptedToolStripMenuItem.Size = New System.Drawing.Size(275, 38)
+        Me.SaveAsEncryptedToolStripMenuItem.Text = "Save as encrypted"
         '
         'ToolStripSeparator3
         '
@@ -547,8 +547,8 @@ Partial Class Form1
     Friend WithEvents OpenNonencryptedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenEncryptedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SaveAsEncryptedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveAsNonencryptedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsEncryptedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton

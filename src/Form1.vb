@@ -17,9 +17,9 @@ Public Class Form1
         ÖffnenToolStripButton.Text = StoreChars.Items(SelectedLanguage).SubItems(1).Text
         OpenEncryptedToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(2).Text
         ToolStripButton1.Text = StoreChars.Items(SelectedLanguage).SubItems(2).Text
-        SaveAsNonencryptedToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(4).Text
+        SaveAsEncryptedToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(4).Text
         ToolStripButton2.Text = StoreChars.Items(SelectedLanguage).SubItems(3).Text
-        SaveAsEncryptedToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(3).Text
+        SaveAsNonencryptedToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(3).Text
         SpeichernToolStripButton.Text = StoreChars.Items(SelectedLanguage).SubItems(4).Text
         ExitToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(5).Text
         UndoToolStripMenuItem.Text = StoreChars.Items(SelectedLanguage).SubItems(6).Text
@@ -477,11 +477,11 @@ Public Class Form1
         crypTNSaveEncrypted()
     End Sub
 
-    Private Sub SaveAsEncryptedToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveAsEncryptedToolStripMenuItem.Click
+    Private Sub SaveAsNonencryptedToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveAsNonencryptedToolStripMenuItem.Click
         crypTNSaveNonEncrypted()
     End Sub
 
-    Private Sub SaveAsNonencryptedToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveAsNonencryptedToolStripMenuItem.Click
+    Private Sub SaveAsEncryptedToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveAsEncryptedToolStripMenuItem.Click
         crypTNSaveEncrypted()
     End Sub
 

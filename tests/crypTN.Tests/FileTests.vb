@@ -7,7 +7,7 @@ Public Class FileTests
                      Dim saved = Path.Combine(folder, "secret.txt")
                      main.TextBox1.Text = "Dear diary," & vbCrLf & "äöü"
                      main.SaveFileDialog2.FileName = saved
-                     Answering(AddressOf main.SaveAsNonencryptedToolStripMenuItem.PerformClick, Press("Save"), Password("pw"))
+                     Answering(AddressOf main.SaveAsEncryptedToolStripMenuItem.PerformClick, Press("Save"), Password("pw"))
                      Assert.DoesNotContain("diary", File.ReadAllText(saved))
 
                      main.TextBox1.Text = "other"
