@@ -60,7 +60,7 @@ Public Class Form2
         Try
             Dim Browse As New System.Windows.Forms.WebBrowser
             Browse.ScriptErrorsSuppressed = True
-            Dim HTML As New String("")
+            Dim HTML As String
 
             Browse.Navigate("http://www.updates.example/Updates.html")
 
@@ -75,13 +75,13 @@ Public Class Form2
             Dim Start As Integer = InStr(HTML, "Current Version: <big><big>") + 27
             Dim [End] As Integer = InStr(Start, HTML, "</big>")
             Dim Length As Integer = [End] - Start
-            Dim Text As String = Mid$(HTML, Start, Length)
+            Dim NewestVersion As String = Mid$(HTML, Start, Length)
 
             ' Any text that differs from Form1.Version counts as an update.
-            If Text = Form1.Version Then
+            If NewestVersion = Form1.Version Then
                 MessageBox.Show("No updates yet.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                If MessageBox.Show("Update located." & vbNewLine & vbNewLine & "Current Version: " & Form1.Version & vbNewLine & "Newest Version: " & Text & vbNewLine & vbNewLine & "Do you wish to update the current version?" & vbNewLine & "(If this text is shown up incorrectly, please press No and try again)", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+                If MessageBox.Show("Update located." & vbNewLine & vbNewLine & "Current Version: " & Form1.Version & vbNewLine & "Newest Version: " & NewestVersion & vbNewLine & vbNewLine & "Do you wish to update the current version?" & vbNewLine & "(If this text is shown up incorrectly, please press No and try again)", "Question", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                     Form6.ShowDialog()
                 End If
             End If
