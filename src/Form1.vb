@@ -272,8 +272,6 @@ Public Class Form1
     End Function
     Public Shared Function crypTNEnCrypt(ByVal plainText As String, _
                                 ByVal key As String) As String
-        'Password
-        Dim passPhrase As String = key
         ' Salt value
         Dim saltValue As String = "mySaltValue"
 
@@ -303,7 +301,7 @@ Public Class Form1
         plainTextBytes = System.Text.Encoding.UTF8.GetBytes(plainText)
 
         Dim DerivePwd As System.Security.Cryptography.PasswordDeriveBytes
-        DerivePwd = New System.Security.Cryptography.PasswordDeriveBytes(passPhrase, _
+        DerivePwd = New System.Security.Cryptography.PasswordDeriveBytes(key, _
                                         saltValueBytes, hashAlgorithm, _
                                         passwordIterations)
         Dim keyBytes As Byte()
@@ -347,8 +345,6 @@ Public Class Form1
 
     Public Shared Function crypTNDeCrypt(ByVal cipherText As String, _
                                     ByVal key As String) As String
-        'Password
-        Dim passPhrase As String = key
         'Salt value
         Dim saltValue As String = "mySaltValue"
 
@@ -385,7 +381,7 @@ Public Class Form1
 
         ' Derivate password, including hash algorithm and iterations
         Dim DerivePwd As System.Security.Cryptography.PasswordDeriveBytes
-        DerivePwd = New System.Security.Cryptography.PasswordDeriveBytes(passPhrase, _
+        DerivePwd = New System.Security.Cryptography.PasswordDeriveBytes(key, _
                                         saltValueBytes, _
                                         hashAlgorithm, _
                                         passwordIterations)
